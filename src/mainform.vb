@@ -118,6 +118,7 @@ Public Class Mainform
         FSet.set1e.Visible = True
         FSet.set1f.Visible = True
         FSet.set1g.Visible = True
+        FSet.CTop.Visible = True
         FSet.tk.Visible = True
         FSet.set2p.Visible = False
         FSet.aboutf.Visible = False
