@@ -89,6 +89,9 @@ Public Class SettingsTests
     Public Sub SettingsIconBringsBackTheWholeBasicPage()
         Mainform.Show()
         Raise(Mainform.Settings, "Click")
+        Raise(FSet.about, "Click")
+        Assert.True(FSet.aboutf.Visible)
+        Assert.Equal("Version: " & My.Application.Info.Version.ToString, FSet.Ver.Text)
         Raise(FSet.set2, "Click")
         Assert.False(FSet.CTop.Visible)
         Raise(FSet, "MouseDoubleClick", Mouse(5, 5))
@@ -98,5 +101,6 @@ Public Class SettingsTests
         Assert.True(FSet.CTop.Visible)
         Assert.True(FSet.set1g.Visible)
         Assert.False(FSet.set2p.Visible)
+        Assert.False(FSet.aboutf.Visible)
     End Sub
 End Class
