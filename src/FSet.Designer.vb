@@ -255,7 +255,7 @@ Partial Class FSet
         'pw3
         '
         Me.pw3.Location = New System.Drawing.Point(97, 72)
-        Me.pw3.Multiline = True
+        Me.pw3.Multiline = False
         Me.pw3.Name = "pw3"
         Me.pw3.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.pw3.Size = New System.Drawing.Size(164, 17)
@@ -274,7 +274,7 @@ Partial Class FSet
         'pw2
         '
         Me.pw2.Location = New System.Drawing.Point(97, 49)
-        Me.pw2.Multiline = True
+        Me.pw2.Multiline = False
         Me.pw2.Name = "pw2"
         Me.pw2.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.pw2.Size = New System.Drawing.Size(164, 17)
@@ -293,7 +293,7 @@ Partial Class FSet
         'pw1
         '
         Me.pw1.Location = New System.Drawing.Point(97, 26)
-        Me.pw1.Multiline = True
+        Me.pw1.Multiline = False
         Me.pw1.Name = "pw1"
         Me.pw1.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.pw1.Size = New System.Drawing.Size(164, 17)

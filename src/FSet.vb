@@ -338,7 +338,8 @@ Public Class FSet
 
     Private Sub set1g_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles set1g.Click
         ' Writing under HKLM can fail without elevated rights, and deleting a Run value that does
-        ' not exist throws. Either failure goes to the message below.
+        ' not exist throws. On either failure the key is closed, the box goes back to what it
+        ' showed before the click, and the message below is shown.
         On Error GoTo 1
         Dim myreg As RegistryKey
         myreg = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
@@ -350,6 +351,8 @@ Public Class FSet
         myreg.Close()
         Exit Sub
 1:
+        If Not myreg Is Nothing Then myreg.Close()
+        set1g.Checked = Not set1g.Checked
         Msg("设置失败 请检查您是否有足够的权限")
     End Sub
 

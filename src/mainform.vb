@@ -333,9 +333,15 @@ Public Class Mainform
         If remindtext.Width < 190 Then remindtext.Left = (190 - remindtext.Width) / 2
     End Sub
     Private Sub Logo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Logo.Click
+        On Error GoTo 1
         Dim Vkey As RegistryKey
         Vkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
         Vkey.SetValue("LanviTra", Application.ExecutablePath)
+        Vkey.Close()
+        Exit Sub
+1:
+        If Not Vkey Is Nothing Then Vkey.Close()
+        Msg("设置失败 请检查您是否有足够的权限")
     End Sub
 
 End Class

@@ -50,6 +50,14 @@ Public Class SettingsTests
         FSet.Close()
         Raise(Mainform.Settings, "Click")
         Assert.True(FSet.set1g.Checked)
+        Registry.LocalMachine.DeleteSubKeyTree(Run)
+        FMsg.txt.ResetText()
+        Try
+            Raise(Mainform.Logo, "Click")
+        Finally
+            Registry.LocalMachine.CreateSubKey(Run).Close()
+        End Try
+        Assert.Equal("设置失败 请检查您是否有足够的权限", FMsg.txt.Text)
     End Sub
 
     <Fact>
@@ -67,6 +75,8 @@ Public Class SettingsTests
             Assert.Equal("密码不能为空", FMsg.txt.Text)
             .pw2.Text = "5678"
             .pw3.Text = "8765"
+            Assert.Equal(Drawn(.pw1), Drawn(.pw2))
+            Assert.Equal(Drawn(.pw2), Drawn(.pw3))
             Raise(.Label3, "Click")
             Assert.Equal("您两次输入的新密码不一致", FMsg.txt.Text)
             Assert.Equal("1234", GetSetting("LanviTra", "Config", "Password"))

@@ -14,6 +14,17 @@ Module Ui
     End Function
 
     ''' <summary>
+    ''' The control as it is drawn on the screen, as a PNG in base64.
+    ''' </summary>
+    Function Drawn(ByVal box As Control) As String
+        Dim image As New Bitmap(box.Width, box.Height)
+        box.DrawToBitmap(image, New Rectangle(0, 0, box.Width, box.Height))
+        Dim png As New IO.MemoryStream
+        image.Save(png, Imaging.ImageFormat.Png)
+        Return Convert.ToBase64String(png.ToArray())
+    End Function
+
+    ''' <summary>
     ''' The last line that a stand-in wrote to its log in LANVITRA_RUN. It runs as a process of its
     ''' own, so this waits for it, up to ten seconds.
     ''' </summary>
