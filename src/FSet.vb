@@ -199,11 +199,11 @@ Public Class FSet
     End Sub
 
     Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label4.Click
-        ' This writes the Note section keys PassWord, text and pwtishi. It does not touch the
-        ' Config Password and PasswordRemind keys that Label3_Click uses.
-        SaveSetting("LanviTra", "Note", "PassWord", 1234)
+        ' This puts back the Config Password and PasswordRemind keys that Label3_Click writes and
+        ' the notepad and lock screen read, and empties the note that the old password guarded.
+        SaveSetting("LanviTra", "Config", "Password", 1234)
         SaveSetting("LanviTra", "Note", "text", "")
-        SaveSetting("LanviTra", "Note", "pwtishi", "")
+        SaveSetting("LanviTra", "Config", "PasswordRemind", "")
         Msg("您的记事本、锁屏密码已经被重置")
     End Sub
 

@@ -32,8 +32,6 @@ Public Class NoteTests
         Raise(FNote.BClose, "Click")
         Raise(FSet.Label4, "Click")
         Assert.Equal("您的记事本、锁屏密码已经被重置", FMsg.txt.Text)
-        Assert.Equal("1234", GetSetting("LanviTra", "Note", "PassWord"))
-        Assert.Equal("", GetSetting("LanviTra", "Note", "pwtishi", "x"))
         Raise(Mainform.note, "Click")
         FNote.pw.Text = "1234"
         Assert.Equal("", FNote.txt.Text)

@@ -93,6 +93,12 @@ Public Class SettingsTests
         Assert.False(screen.IsDisposed)
         screen.pw.Text = "5678"
         Assert.True(screen.IsDisposed)
+        Raise(FSet.Label4, "Click")
+        Assert.Equal("", GetSetting("LanviTra", "Config", "PasswordRemind"))
+        Raise(Mainform.lock, "Click")
+        screen = FLock
+        screen.pw.Text = "1234"
+        Assert.True(screen.IsDisposed)
     End Sub
 
     <Fact>
