@@ -1,7 +1,7 @@
 Public Class FLock
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
-        If keyData = (CType(Keys.F4, Integer) + CType(Keys.Alt, Integer)) Then Return True
+        If keyData = (Keys.F4 Or Keys.Alt) Then Return True
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub FLock_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.LostFocus
