@@ -1,12 +1,7 @@
 Imports Microsoft.Win32
-Imports System.Runtime.InteropServices
 Public Class Mainform
-    <DllImport("user32", EntryPoint:="SetClassLongA", ExactSpelling:=True, CharSet:=System.Runtime.InteropServices.CharSet.Ansi, SetLastError:=True)> _
-    Public Shared Function SetClassLong(ByVal hwnd As Integer, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
-    End Function
-    <DllImport("user32", EntryPoint:="GetClassLongA", ExactSpelling:=True, CharSet:=System.Runtime.InteropServices.CharSet.Ansi, SetLastError:=True)> _
-    Public Shared Function GetClassLong(ByVal hwnd As Integer, ByVal nIndex As Integer) As Integer
-    End Function
+    Public Declare Function SetClassLong Lib "user32" Alias "SetClassLongA" (ByVal hwnd As Integer, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
+    Public Declare Function GetClassLong Lib "user32" Alias "GetClassLongA" (ByVal hwnd As Integer, ByVal nIndex As Integer) As Integer
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' Alt+F4 is swallowed, so dragging to the bottom edge is the only way to exit.
         If (keyData = (Keys.F4 Or Keys.Alt)) Then
