@@ -53,7 +53,7 @@ Public Class Mainform
             Me.BackColor = Drawing.Color.Black
         End If
     End Sub
-    Private Sub Form1_(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         st = 0
         ' The form moves by the cursor's offset from the grab point, which keeps that point under
         ' the cursor. Grabbed at (30,20) with the cursor now at (35,18), the form moves +5, -2.
